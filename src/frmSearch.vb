@@ -292,6 +292,11 @@ Public Class frmSearch
         frmSearch1 = Nothing
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        ' Closing the list asks the same exit question as its own Exit Program.
+        frmViewReagent1.Close()
+    End Sub
+
     Private Sub frmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtReagent.Focus()
     End Sub
