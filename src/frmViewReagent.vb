@@ -300,10 +300,6 @@ Public Class frmViewReagent
 
             intCurrentPageNum = intCurrentPageNum + 1
         End If
-
-        ' Dispose
-
-        g.Dispose()
     End Sub
 
     ''' <summary>

@@ -1,4 +1,4 @@
-''' <summary>The reagent list and what it does to the file: view, add and delete (jobs 2 to 4).</summary>
+''' <summary>The reagent list: view, add, delete, print preview and print (jobs 2 to 4, 6 and 7).</summary>
 Public Class ListTests
     Inherits LabTest
 
@@ -88,5 +88,47 @@ Public Class ListTests
         Drive(AddressOf frmViewReagent1.btnDelete.PerformClick)
         Assert.Equal({"Ethanol"}, FileNames())
         Assert.Equal({"Ethanol"}, GridNames(grid))
+    End Sub
+
+    <Fact>
+    Sub PrintPreviewDrawsTheGridOnOnePage()
+        WriteList(("Saline", "L2", #6/1/2027#), ("Ethanol", "L1", #3/15/2027#))
+        OpenList()
+        Dim pages As Integer = -1
+        Drive(AddressOf frmViewReagent1.PrintPreviewToolStripMenuItem.PerformClick,
+              [Step]("PrintPreviewDialog", Sub(f)
+                                               Application.DoEvents()
+                                               ' Mono's preview control keeps the rendered pages in this field.
+                                               Dim preview As PrintPreviewControl = CType(f, PrintPreviewDialog).PrintPreviewControl
+                                               pages = CType(preview.GetType().GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(preview), Array).Length
+                                               f.Close()
+                                           End Sub))
+        Assert.Equal(1, frmViewReagent1.intCurrentPageNum)
+        Assert.Equal(1, pages)
+    End Sub
+
+    <Fact>
+    Sub PrintWritesTheHeadersAndReagentsToTheDefaultPrinter()
+        WriteList(("Saline", "L2", #6/1/2027#), ("Ethanol", "L1", #3/15/2027#))
+        OpenList()
+        ' The printer stand-in (stubs/printer.sh) writes each job as a PDF into ~/PDF.
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As String() = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {})
+        Drive(AddressOf frmViewReagent1.PrintToolStripMenuItem.PerformClick,
+              [Step]("DialogForm", Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()))
+        Dim text As String = ""
+        Dim deadline As Date = Date.Now.AddSeconds(30)
+        While Not text.Contains("Saline") AndAlso Date.Now < deadline
+            Threading.Thread.Sleep(300)
+            Dim pdf As String = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf").Except(before).FirstOrDefault(), Nothing)
+            If pdf IsNot Nothing Then
+                Using pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    text = pdftotext.StandardOutput.ReadToEnd()
+                End Using
+            End If
+        End While
+        For Each expected In {"Reagent", "Lot Number", "Ethanol", "Saline"}
+            Assert.Contains(expected, text)
+        Next
     End Sub
 End Class
