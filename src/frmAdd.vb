@@ -62,8 +62,8 @@ Public Class frmAdd
         Else
             errorProvider1.SetError(txtMonthExp, "")
         End If
-        If (txtDayExp.Text = "" Or Val(txtDayExp.Text) < 1 Or Val(txtDayExp.Text) > 31) Then
-            errorProvider1.SetError(txtDayExp, "Enter a value between 1 and 31")
+        If (txtDayExp.Text = "" Or Val(txtDayExp.Text) < 1 Or Val(txtDayExp.Text) > daysInMonth(txtMonthExp, txtYearExp)) Then
+            errorProvider1.SetError(txtDayExp, "Enter a value between 1 and " & daysInMonth(txtMonthExp, txtYearExp))
             boolError = True
         Else
             errorProvider1.SetError(txtDayExp, "")
@@ -80,8 +80,8 @@ Public Class frmAdd
         Else
             errorProvider1.SetError(txtMonthVal, "")
         End If
-        If (txtDayVal.Text = "" Or Val(txtDayVal.Text) < 1 Or Val(txtDayVal.Text) > 31) Then
-            errorProvider1.SetError(txtDayVal, "Enter a value between 1 and 31")
+        If (txtDayVal.Text = "" Or Val(txtDayVal.Text) < 1 Or Val(txtDayVal.Text) > daysInMonth(txtMonthVal, txtYearVal)) Then
+            errorProvider1.SetError(txtDayVal, "Enter a value between 1 and " & daysInMonth(txtMonthVal, txtYearVal))
             boolError = True
         Else
             errorProvider1.SetError(txtDayVal, "")
@@ -98,8 +98,8 @@ Public Class frmAdd
         Else
             errorProvider1.SetError(txtMonthRec, "")
         End If
-        If (txtDayRec.Text = "" Or Val(txtDayRec.Text) < 1 Or Val(txtDayRec.Text) > 31) Then
-            errorProvider1.SetError(txtDayRec, "Enter a value between 1 and 31")
+        If (txtDayRec.Text = "" Or Val(txtDayRec.Text) < 1 Or Val(txtDayRec.Text) > daysInMonth(txtMonthRec, txtYearRec)) Then
+            errorProvider1.SetError(txtDayRec, "Enter a value between 1 and " & daysInMonth(txtMonthRec, txtYearRec))
             boolError = True
         Else
             errorProvider1.SetError(txtDayRec, "")
@@ -116,8 +116,8 @@ Public Class frmAdd
         Else
             errorProvider1.SetError(txtMonthOpen, "")
         End If
-        If (txtDayOpen.Text = "" Or Val(txtDayOpen.Text) < 1 Or Val(txtDayOpen.Text) > 31) Then
-            errorProvider1.SetError(txtDayOpen, "Enter a value between 1 and 31")
+        If (txtDayOpen.Text = "" Or Val(txtDayOpen.Text) < 1 Or Val(txtDayOpen.Text) > daysInMonth(txtMonthOpen, txtYearOpen)) Then
+            errorProvider1.SetError(txtDayOpen, "Enter a value between 1 and " & daysInMonth(txtMonthOpen, txtYearOpen))
             boolError = True
         Else
             errorProvider1.SetError(txtDayOpen, "")
@@ -144,13 +144,12 @@ Public Class frmAdd
         intNumberofVials = Val(txtNumberofVials.Text)
         strValidationMethod = txtValidationMethod.Text.Trim()
         strOther = txtOther.Text.Trim()
-        ' The checks above bound each day to 1 through 31 without regard to the month. New Date
-        ' raises an exception when the day is past the end of the month, for example day 30 with
-        ' month 2.
-        dateExpiration = New Date(txtYearExp.Text, txtMonthExp.Text, txtDayExp.Text)
-        dateValidation = New Date(txtYearVal.Text, txtMonthVal.Text, txtDayVal.Text)
-        dateReceived = New Date(txtYearRec.Text, txtMonthRec.Text, txtDayRec.Text)
-        dateOpened = New Date(txtYearOpen.Text, txtMonthOpen.Text, txtDayOpen.Text)
+        ' The checks above bound each day to the length of its month, so New Date gets a real day.
+        ' Val reads each part as the checks did, so "3x" is month 3 here too.
+        dateExpiration = New Date(Val(txtYearExp.Text), Val(txtMonthExp.Text), Val(txtDayExp.Text))
+        dateValidation = New Date(Val(txtYearVal.Text), Val(txtMonthVal.Text), Val(txtDayVal.Text))
+        dateReceived = New Date(Val(txtYearRec.Text), Val(txtMonthRec.Text), Val(txtDayRec.Text))
+        dateOpened = New Date(Val(txtYearOpen.Text), Val(txtMonthOpen.Text), Val(txtDayOpen.Text))
 
         ' A reagent name has to be unique. We check if it is unique or else we reject the data. We look at the data file
         ' check if the data we are going to write already exists or is same as the new one. If unique,  we write the data.
@@ -206,6 +205,15 @@ Public Class frmAdd
             End If
         Next
     End Sub
+
+    'Returns the number of days in the month that the month and year textboxes hold, or 31 while
+    'either is out of range (its own check marks it then).
+    Function daysInMonth(ByVal monthTextbox As TextBox, ByVal yearTextbox As TextBox) As Integer
+        If Val(monthTextbox.Text) < 1 Or Val(monthTextbox.Text) > 12 Or Val(yearTextbox.Text) < 1950 Or Val(yearTextbox.Text) > 2099 Then
+            Return 31
+        End If
+        Return Date.DaysInMonth(Val(yearTextbox.Text), Val(monthTextbox.Text))
+    End Function
 
     'Close the Form
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
