@@ -126,12 +126,13 @@ Public Class frmSearch
 
                 'This section focuses on evaluating the date textboxes in the main form and inserting its value into the object.
                 Dim dateCheckTextboxes = ((txtMonthExp.Text <> "") And (txtDayExp.Text <> "") And (txtYearExp.Text <> ""))
-                Dim dateCheck = txtMonthExp.Text & "/" & txtDayExp.Text & "/" & txtYearExp.Text
+                ' Year first, so IsDate reads the parts in this order whatever the culture's day and month order.
+                Dim dateCheck = txtYearExp.Text & "-" & txtMonthExp.Text & "-" & txtDayExp.Text
 
                 If dateCheckTextboxes And IsDate(dateCheck) Then
 
                     Dim dateCheckTextboxes1 = ((txtMonthExp1.Text <> "") And (txtDayExp1.Text <> "") And (txtYearExp1.Text <> ""))
-                    Dim dateCheck1 As String = txtMonthExp1.Text & "/" & txtDayExp1.Text & "/" & txtYearExp1.Text
+                    Dim dateCheck1 As String = txtYearExp1.Text & "-" & txtMonthExp1.Text & "-" & txtDayExp1.Text
 
                     If dateCheckTextboxes1 And IsDate(dateCheck1) Then
 
@@ -165,23 +166,18 @@ Public Class frmSearch
                 ' In VB, comparing a string with Nothing treats Nothing as "", so this is the same
                 ' empty check used in the expiration block.
                 Dim dateCheckTextboxesVal As Boolean = ((txtMonthVal.Text <> Nothing) And (txtDayVal.Text <> Nothing) And (txtYearVal.Text <> Nothing))
-                Dim dateCheckVal As String = txtMonthVal.Text & "/" & txtDayVal.Text & "/" & txtYearVal.Text
+                Dim dateCheckVal As String = txtYearVal.Text & "-" & txtMonthVal.Text & "-" & txtDayVal.Text
 
                 Dim dateCheck1Val As String
                 If dateCheckTextboxesVal And IsDate(dateCheckVal) Then
 
                     Dim dateCheckTextboxes1Val As Boolean = ((txtMonthVal1.Text <> Nothing) And (txtDayVal1.Text <> Nothing) And (txtYearVal1.Text <> Nothing))
-                    dateCheck1Val = txtMonthVal1.Text & "/" & txtDayVal1.Text & "/" & txtYearVal1.Text
+                    dateCheck1Val = txtYearVal1.Text & "-" & txtMonthVal1.Text & "-" & txtDayVal1.Text
 
                     If dateCheckTextboxes1Val And IsDate(dateCheck1Val) Then
 
-                        ' dateCheck1Val is reused to hold the From date string, so after this line
-                        ' it no longer holds the To date.
-                        dateCheck1Val = txtMonthVal.Text & "/" & txtDayVal.Text & "/" & txtYearVal.Text
-
-                        ' CDate reads this month/day/year string using the current culture, while
-                        ' the To date is built from separate year, month and day parts.
-                        validateDate = CDate(dateCheck1Val)
+                        ' The From date is built from its year, month and day parts, like the To date.
+                        validateDate = New Date(txtYearVal.Text, txtMonthVal.Text, txtDayVal.Text)
                         reag.ValidationDate = validateDate
                         validateDate2 = New Date(txtYearVal1.Text, txtMonthVal1.Text, txtDayVal1.Text)
                         reag.ValidationDate2 = validateDate2
@@ -202,18 +198,17 @@ Public Class frmSearch
 
 
                 Dim dateCheckTextboxesRec As Boolean = ((txtMonthRec.Text <> Nothing) And (txtDayRec.Text <> Nothing) And (txtYearRec.Text <> Nothing))
-                Dim dateCheckRec As String = txtMonthRec.Text & "/" & txtDayRec.Text & "/" & txtYearRec.Text
+                Dim dateCheckRec As String = txtYearRec.Text & "-" & txtMonthRec.Text & "-" & txtDayRec.Text
 
 
                 If dateCheckTextboxesRec And IsDate(dateCheckRec) Then
 
                     Dim dateCheckTextboxes1Rec As Boolean = ((txtMonthRec1.Text <> Nothing) And (txtDayRec1.Text <> Nothing) And (txtYearRec1.Text <> Nothing))
-                    Dim dateCheck1Rec As String = txtMonthRec1.Text & "/" & txtDayRec1.Text & "/" & txtYearRec1.Text
+                    Dim dateCheck1Rec As String = txtYearRec1.Text & "-" & txtMonthRec1.Text & "-" & txtDayRec1.Text
 
                     If dateCheckTextboxes1Rec And IsDate(dateCheck1Rec) Then
 
-                        dateCheckRec = txtMonthRec.Text & "/" & txtDayRec.Text & "/" & txtYearRec.Text
-                        dateRec = CDate(dateCheckRec)
+                        dateRec = New Date(txtYearRec.Text, txtMonthRec.Text, txtDayRec.Text)
                         reag.ReceivedDate = dateRec
                         dateRec2 = New Date(txtYearRec1.Text, txtMonthRec1.Text, txtDayRec1.Text)
                         reag.ReceivedDate2 = dateRec2
@@ -235,18 +230,17 @@ Public Class frmSearch
                 'Open
 
                 Dim dateCheckTextboxesOpen As Boolean = ((txtMonthOpen.Text <> Nothing) And (txtDayOpen.Text <> Nothing) And (txtYearOpen.Text <> Nothing))
-                Dim dateCheckOpen As String = txtMonthOpen.Text & "/" & txtDayOpen.Text & "/" & txtYearOpen.Text
+                Dim dateCheckOpen As String = txtYearOpen.Text & "-" & txtMonthOpen.Text & "-" & txtDayOpen.Text
 
 
                 If dateCheckTextboxesOpen And IsDate(dateCheckOpen) Then
 
                     Dim dateCheckTextboxes1Open As Boolean = ((txtMonthOpen1.Text <> Nothing) And (txtDayOpen1.Text <> Nothing) And (txtYearOpen1.Text <> Nothing))
-                    Dim dateCheck1Open As String = txtMonthOpen1.Text & "/" & txtDayOpen1.Text & "/" & txtYearOpen1.Text
+                    Dim dateCheck1Open As String = txtYearOpen1.Text & "-" & txtMonthOpen1.Text & "-" & txtDayOpen1.Text
 
                     If dateCheckTextboxes1Open And IsDate(dateCheck1Open) Then
 
-                        dateCheckOpen = txtMonthOpen.Text & "/" & txtDayOpen.Text & "/" & txtYearOpen.Text
-                        dateOpen = CDate(dateCheckOpen)
+                        dateOpen = New Date(txtYearOpen.Text, txtMonthOpen.Text, txtDayOpen.Text)
                         reag.DateOpened = dateOpen
                         dateOpen2 = New Date(txtYearOpen1.Text, txtMonthOpen1.Text, txtDayOpen1.Text)
                         reag.DateOpened2 = dateOpen2
