@@ -253,17 +253,17 @@ Module modData
                             xtr.Read()
                     End Select
                 End While
-
-                ' Closing releases the file so addRow and deleteRecordFile can write to it
-                ' afterwards.
-                fsReadXml.Close()
-                xtr.Close()
             End If
 
         Catch exc As Exception
             MessageBox.Show(exc.ToString())
         Finally
-
+            ' Closing releases the file, after a read error too, so addRow and deleteRecordFile can
+            ' write to it afterwards.
+            If fsReadXml IsNot Nothing Then
+                fsReadXml.Close()
+                xtr.Close()
+            End If
         End Try
 
         Return dtTable
@@ -272,6 +272,10 @@ Module modData
     Function testDataFromFile1(ByVal strFilePath As String, ByVal reagentToSearch As Reagent) As DataTable
         Dim dtTable1 As New DataTable
         dtTable1 = retrieveDataFromFile(strFilePath)
+        ' A missing file gives a table with no columns, and so no rows to search.
+        If dtTable1.Columns.Count = 0 Then
+            Return dtTable1
+        End If
 
         ' Renames columns to match the space-free names used in the filter expression built below.
         dtTable1.Columns(0).ColumnName = "Name"
