@@ -81,7 +81,7 @@ Public Class frmViewReagent
             Dim landscape As Boolean
             Dim paperSize As System.Drawing.Printing.PaperKind
 
-            If .ShowDialog <> Windows.Forms.DialogResult.None Then
+            If .ShowDialog <> Windows.Forms.DialogResult.OK Then
             Else
                 left = .PageSettings.Margins.Left
                 right = .PageSettings.Margins.Right
@@ -109,6 +109,7 @@ Public Class frmViewReagent
             PrintPreviewDialog1.Document = printDoc1
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -180,13 +181,14 @@ Public Class frmViewReagent
             ' Draw String   |  Indexing Value                  |  Font      |  Brush     |  Row Location by X and Y coordinates      '
             '               |                                  |            |            |                                           '
         End Using
+        myfont.Dispose()
     End Sub
 
 
     Private Sub dgViewReagent_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgViewReagent.UserDeletedRow
-        Dim index As Integer = dgViewReagent.CurrentRow.Index
         Dim deletedRow As Reagent = New Reagent
-        With dgViewReagent.CurrentRow
+        ' e.Row is the deleted row; after the Delete key the current row is already another one.
+        With e.Row
             ' Cells are read by position, so the grid columns must stay in the order name, lot,
             ' vials, method, other, expiration, validation, received, opened.
             deletedRow.Name = .Cells(0).Value
@@ -201,8 +203,14 @@ Public Class frmViewReagent
         End With
 
         ' The cell values are copied above before this removal, because the row they come from is
-        ' gone afterwards.
-        dtReagentListTable.Rows.RemoveAt(index)
+        ' gone afterwards. The grid is sorted, so its row index is not the table's; the table row is
+        ' found by name, as the file's record is.
+        For Each tableRow As DataRow In dtReagentListTable.Rows
+            If tableRow("Reagent") = deletedRow.Name Then
+                dtReagentListTable.Rows.Remove(tableRow)
+                Exit For
+            End If
+        Next
 
         Dim prograssBar As frmMessagebox
 
