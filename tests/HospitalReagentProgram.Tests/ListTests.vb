@@ -26,6 +26,15 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Sub ListOpensPastABadDateAndLeavesTheFileFree()
+        WriteList(("Saline", "L2", #6/1/2027#))
+        IO.File.WriteAllText(strFilePath, IO.File.ReadAllText(strFilePath).Replace("46032", "1/10/2026"))
+        Drive(AddressOf OpenList, Answer(DialogResult.OK), Answer(DialogResult.OK))
+        Assert.Equal(9, frmViewReagent1.dgViewReagent.ColumnCount)
+        IO.File.Open(strFilePath, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Close()
+    End Sub
+
+    <Fact>
     Sub AddAppendsTheReagentShowsItAndClearsTheBoxes()
         WriteList(("Saline", "L2", #6/1/2027#))
         OpenList()
@@ -33,6 +42,8 @@ Public Class ListTests
         Drive(AddressOf frmViewReagent1.btnAdd.PerformClick,
               [Step]("frmAdd", Sub(f)
                                    Fill(f, "Ethanol")
+                                   ' A stray character after a date part is read past, as the range check reads it.
+                                   CType(f, frmAdd).txtDayExp.Text = "15x"
                                    CType(f, frmAdd).btnAddReagent.PerformClick()
                                    cleared = f.Controls.OfType(Of TextBox).All(Function(b) b.Text = "")
                                    f.Close()
@@ -40,6 +51,7 @@ Public Class ListTests
               Answer(DialogResult.OK))
         Assert.Equal({"Saline", "Ethanol"}, FileNames())
         Assert.Equal({"Ethanol", "Saline"}, GridNames(frmViewReagent1.dgViewReagent))
+        Assert.Equal(#3/15/2027#, frmViewReagent1.dgViewReagent.Rows(0).Cells(5).Value)
         Assert.True(cleared)
         Assert.Null(frmAdd1)
     End Sub
@@ -54,11 +66,13 @@ Public Class ListTests
                                    Fill(add, "Ethanol")
                                    add.txtLotNumber.Text = ""
                                    add.txtMonthExp.Text = "13"
+                                   add.txtMonthVal.Text = "2"
+                                   add.txtDayVal.Text = "29"
                                    add.btnAddReagent.PerformClick()
                                    marks = add.Controls.OfType(Of TextBox).Where(Function(b) add.errorProvider1.GetError(b) <> "").Select(Function(b) b.Name).OrderBy(Function(n) n).ToArray()
                                    f.Close()
                                End Sub))
-        Assert.Equal({"txtLotNumber", "txtMonthExp"}, marks)
+        Assert.Equal({"txtDayVal", "txtLotNumber", "txtMonthExp"}, marks)
         Assert.Empty(FileNames())
     End Sub
 

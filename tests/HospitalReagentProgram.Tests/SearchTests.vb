@@ -11,12 +11,30 @@ Public Class SearchTests
 
     <Fact>
     Sub SearchFindsTheRowsMatchingTextAndDateRange()
+        ' The boxes take month, day, year whatever the culture; here it puts the day first.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim search As frmSearch = OpenSearch()
+            search.txtLotNumber.Text = "L1"
+            search.txtMonthExp.Text = "1" : search.txtDayExp.Text = "1" : search.txtYearExp.Text = "2027"
+            search.txtMonthExp1.Text = "12" : search.txtDayExp1.Text = "31" : search.txtYearExp1.Text = "2027"
+            search.txtMonthVal.Text = "1" : search.txtDayVal.Text = "9" : search.txtYearVal.Text = "2026"
+            search.txtMonthVal1.Text = "1" : search.txtDayVal1.Text = "11" : search.txtYearVal1.Text = "2026"
+            search.btnSearch.PerformClick()
+            Assert.Equal({"Ethanol"}, GridNames(search.dgSearchResults))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Sub SearchFindsNothingOnceTheFileIsGone()
         Dim search As frmSearch = OpenSearch()
-        search.txtLotNumber.Text = "L1"
-        search.txtMonthExp.Text = "1" : search.txtDayExp.Text = "1" : search.txtYearExp.Text = "2027"
-        search.txtMonthExp1.Text = "12" : search.txtDayExp1.Text = "31" : search.txtYearExp1.Text = "2027"
-        search.btnSearch.PerformClick()
-        Assert.Equal({"Ethanol"}, GridNames(search.dgSearchResults))
+        IO.File.Delete(strFilePath)
+        search.txtReagent.Text = "Ethanol"
+        Drive(AddressOf search.btnSearch.PerformClick)
+        Assert.Empty(GridNames(search.dgSearchResults))
     End Sub
 
     <Fact>
