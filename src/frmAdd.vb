@@ -13,7 +13,7 @@ Public Class frmAdd
         Dim strValidationMethod, strOther As String
         Dim dateExpiration, dateValidation, dateReceived, dateOpened As Date
         Dim objAddReagent() As Object
-        Dim valLotNumber As String
+        Dim strLotNumber As String
         Dim dtblReadFile As DataTable
         Dim drowReadFile As DataRow
         Dim drowColReadFile As DataRowCollection
@@ -138,7 +138,7 @@ Public Class frmAdd
 
         ' If input data is validated without errors , add data to the database 
         strReagent = txtReagent.Text.Trim()
-        valLotNumber = txtLotNumber.Text.Trim()
+        strLotNumber = txtLotNumber.Text.Trim()
         ' Val reads the leading number, and the result is rounded when it is stored in a Long. For
         ' example, "2.5" becomes 2 and "3.5" becomes 4.
         intNumberofVials = Val(txtNumberofVials.Text)
@@ -153,7 +153,7 @@ Public Class frmAdd
 
         ' A reagent name has to be unique. We check if it is unique or else we reject the data. We look at the data file
         ' check if the data we are going to write already exists or is same as the new one. If unique,  we write the data.
-        objAddReagent = {strReagent, valLotNumber, intNumberofVials, strValidationMethod, strOther, dateExpiration.ToOADate,
+        objAddReagent = {strReagent, strLotNumber, intNumberofVials, strValidationMethod, strOther, dateExpiration.ToOADate,
                          dateValidation.ToOADate, dateReceived.ToOADate, dateOpened.ToOADate}
         ' The duplicate check reads the data file before the file-existence step below runs.
         dtblReadFile = modData.retrieveDataFromFile(strFilePath)

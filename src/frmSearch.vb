@@ -262,7 +262,7 @@ Public Class frmSearch
                 'The reagent object will call this function and has its data checked against the data within the
                 'XML file. Positive matches are stored in a dataset that is called and displayed by this return.
 
-                dgSearchResults.DataSource = modData.testDataFromFile1(modAppVariables.strFilePath, reag)
+                dgSearchResults.DataSource = modData.searchDataFromFile(modAppVariables.strFilePath, reag)
 
             Catch ex As Exception
                 ' Any failure while building the criteria or reading the file is shown as the full

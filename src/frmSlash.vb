@@ -1,16 +1,16 @@
 Public Class frmSlash
 
     Private Sub frmSlash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim a As String
+        Dim strCopyright As String
         Dim strMajor As String
-        Dim strMinor As Object
+        Dim strMinor As String
 
-        a = "Copyright @2008 All rights reserved"
+        strCopyright = "Copyright @2008 All rights reserved"
         strMajor = My.Application.Info.Version.Major
         strMinor = My.Application.Info.Version.Minor
         ' Leading blank lines push the notice to the box's bottom; version 2.1 shows "Version 2
         ' Minor 1".
-        txtRights.Text = Environment.NewLine & Environment.NewLine & Environment.NewLine & Environment.NewLine & Environment.NewLine & a & "  Version " & strMajor & " Minor " & strMinor
+        txtRights.Text = Environment.NewLine & Environment.NewLine & Environment.NewLine & Environment.NewLine & Environment.NewLine & strCopyright & "  Version " & strMajor & " Minor " & strMinor
         ' Three-second splash; Tick checks this same value, so change both together.
         Timer1.Interval = 3000
         Timer1.Enabled = True

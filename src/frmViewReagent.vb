@@ -117,7 +117,7 @@ Public Class frmViewReagent
     ''' The search form is modeless, so when it is already open it is brought forward rather than
     ''' opened again.
     ''' </summary>
-    Private Sub SearchReagentToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchReagentToolStripMenuItem.Click
+    Private Sub SearchReagentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchReagentToolStripMenuItem.Click
         If frmSearch1 IsNot Nothing Then
             frmSearch1.BringToFront()
         Else
@@ -212,15 +212,15 @@ Public Class frmViewReagent
             End If
         Next
 
-        Dim prograssBar As frmMessagebox
+        Dim progressMessage As frmMessagebox
 
         modData.deleteRecordFile(deletedRow, strFilePath)
 
         modData.refreshDataGrid()
 
-        prograssBar = New frmMessagebox()
+        progressMessage = New frmMessagebox()
         ' The message form is modal, so the handler returns only after it is closed.
-        prograssBar.ShowDialog()
+        progressMessage.ShowDialog()
 
     End Sub
 
@@ -260,7 +260,7 @@ Public Class frmViewReagent
         ' nothing.
         Dim rowCount As Integer = dgViewReagent.RowCount - 1
         Dim g As Graphics = e.Graphics
-        Dim pageSize As Size
+        Dim headerOffset As Size
 
         Dim rect As Rectangle = New Rectangle
         Dim columnCell As DataGridViewCell
@@ -275,17 +275,17 @@ Public Class frmViewReagent
                 rect.Width = columnCell.Size.Width
 
                 ' Header boxes start at x 90 and move right by each header's own width, because
-                ' pageSize adds each header size; widths of 100 and 120 give boxes at 90 and 190.
-                g.DrawRectangle(Pens.Black, pageSize.Width + 90, rect.Y, rect.Width, rect.Height)
+                ' headerOffset adds each header size; widths of 100 and 120 give boxes at 90 and 190.
+                g.DrawRectangle(Pens.Black, headerOffset.Width + 90, rect.Y, rect.Width, rect.Height)
 
-                g.DrawString(dgViewReagent.Columns(i).HeaderText, myFont, Brushes.Black, pageSize.Width + 93, y)
-                pageSize += rect.Size
+                g.DrawString(dgViewReagent.Columns(i).HeaderText, myFont, Brushes.Black, headerOffset.Width + 93, y)
+                headerOffset += rect.Size
             Next
 
             ' Data boxes are a fixed 100 wide at x = 100*(i+1)-10, so column 0 sits at 90 and
             ' column 1 at 190, lining up with the headers only where a header is 100 wide.
             Dim xCord As Integer = 100
-            Dim rectWidth As Integer = 22
+            Dim rectHeight As Integer = 22
             Dim yCord As Integer = 0
             For r As Integer = 0 To rowCount
                 For i As Integer = 0 To columnCount
@@ -293,7 +293,7 @@ Public Class frmViewReagent
 
                     'keeps the rows and columns alined
 
-                    g.DrawRectangle(Pens.Black, xCord * (i + 1) - 10, 32 + yCord, xCord, rectWidth)
+                    g.DrawRectangle(Pens.Black, xCord * (i + 1) - 10, 32 + yCord, xCord, rectHeight)
                     g.DrawString(columnCell.Value, myFont, Brushes.Black, xCord * (i + 1) - 8, 37 + yCord)
 
                 Next

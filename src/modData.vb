@@ -269,26 +269,26 @@ Module modData
         Return dtTable
     End Function
 
-    Function testDataFromFile1(ByVal strFilePath As String, ByVal reagentToSearch As Reagent) As DataTable
-        Dim dtTable1 As New DataTable
-        dtTable1 = retrieveDataFromFile(strFilePath)
+    Function searchDataFromFile(ByVal strFilePath As String, ByVal reagentToSearch As Reagent) As DataTable
+        Dim dtReagentTable As DataTable
+        dtReagentTable = retrieveDataFromFile(strFilePath)
         ' A missing file gives a table with no columns, and so no rows to search.
-        If dtTable1.Columns.Count = 0 Then
-            Return dtTable1
+        If dtReagentTable.Columns.Count = 0 Then
+            Return dtReagentTable
         End If
 
         ' Renames columns to match the space-free names used in the filter expression built below.
-        dtTable1.Columns(0).ColumnName = "Name"
-        dtTable1.Columns(1).ColumnName = "LotNumber"
-        dtTable1.Columns(2).ColumnName = "NumberofVial"
-        dtTable1.Columns(3).ColumnName = "ValidationMethod"
-        dtTable1.Columns(4).ColumnName = "Other"
-        dtTable1.Columns(5).ColumnName = "ExpirationDate"
-        dtTable1.Columns(6).ColumnName = "ValidationDate"
-        dtTable1.Columns(7).ColumnName = "ReceivedDate"
-        dtTable1.Columns(8).ColumnName = "DateOpened"
+        dtReagentTable.Columns(0).ColumnName = "Name"
+        dtReagentTable.Columns(1).ColumnName = "LotNumber"
+        dtReagentTable.Columns(2).ColumnName = "NumberofVial"
+        dtReagentTable.Columns(3).ColumnName = "ValidationMethod"
+        dtReagentTable.Columns(4).ColumnName = "Other"
+        dtReagentTable.Columns(5).ColumnName = "ExpirationDate"
+        dtReagentTable.Columns(6).ColumnName = "ValidationDate"
+        dtReagentTable.Columns(7).ColumnName = "ReceivedDate"
+        dtReagentTable.Columns(8).ColumnName = "DateOpened"
 
-        Dim dt1 As New DataTable
+        Dim dtResults As DataTable
         Dim sbWhereClause As New System.Text.StringBuilder
         Dim blnReagentCriteria As Boolean = False
 
@@ -395,18 +395,18 @@ Module modData
                 blnReagentCriteria = True
             End If
         End If
-        ' Clone copies only the schema, so dt1 starts empty and receives the matching rows.
-        dt1 = dtTable1.Clone
+        ' Clone copies only the schema, so dtResults starts empty and receives the matching rows.
+        dtResults = dtReagentTable.Clone
         ' With no criteria the expression is empty, and Select returns every row.
-        Dim rows() As DataRow = dtTable1.Select(sbWhereClause.ToString)
+        Dim rows() As DataRow = dtReagentTable.Select(sbWhereClause.ToString)
         'Test if the rows exist
         For Each dr As DataRow In rows
             If dr IsNot Nothing Then
-                dt1.ImportRow(dr)
-                Console.WriteLine(dt1.Columns(0).ToString + " " + dt1.Columns(1).ToString + " " + dt1.Columns(2).ToString + " " + dt1.Columns(3).ToString + " " + dt1.Columns(4).ToString + " " + dt1.Columns(5).ToString + " " + dt1.Columns(6).ToString + " " + dt1.Columns(7).ToString + " " + dt1.Columns(8).ToString)
+                dtResults.ImportRow(dr)
+                Console.WriteLine(dtResults.Columns(0).ToString + " " + dtResults.Columns(1).ToString + " " + dtResults.Columns(2).ToString + " " + dtResults.Columns(3).ToString + " " + dtResults.Columns(4).ToString + " " + dtResults.Columns(5).ToString + " " + dtResults.Columns(6).ToString + " " + dtResults.Columns(7).ToString + " " + dtResults.Columns(8).ToString)
             End If
         Next
-        Return dt1
+        Return dtResults
     End Function
 
 
