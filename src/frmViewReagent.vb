@@ -246,15 +246,6 @@ Public Class frmViewReagent
 
     Private Sub printDoc1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDoc1.PrintPage
 
-        ' Step 1 - Decide which records will fit on the page
-
-        ' Step 2 - Draw the data onto the page
-        ' Draw some lines, then print some text, then some more lines, etc.
-
-        ' Print the data
-
-        ' Check to see if there are more pages
-
         Dim columnCount As Integer = dgViewReagent.ColumnCount - 1
         ' This is the last row index, not the count; an empty grid gives -1 and the row loop draws
         ' nothing.

@@ -1,4 +1,4 @@
-''' <summary>The reagent list: view, add, delete, print preview and print (jobs 2 to 4, 6 and 7).</summary>
+''' <summary>The reagent list: view, add, delete, print preview and print.</summary>
 Public Class ListTests
     Inherits LabTest
 

@@ -1,4 +1,4 @@
-''' <summary>Start, exit, program info and the way back to the list (jobs 1, 8, 9 and 10).</summary>
+''' <summary>Start, exit, program info and the way back to the list.</summary>
 Public Class ProgramTests
     Inherits LabTest
 

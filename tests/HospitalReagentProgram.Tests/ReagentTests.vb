@@ -1,4 +1,4 @@
-''' <summary>Reagent.isReagentEqual (job 11).</summary>
+''' <summary>Reagent.isReagentEqual.</summary>
 Public Class ReagentTests
 
     Private Shared Function Make(name As String, lot As String, expires As Date) As Reagent

@@ -1,4 +1,4 @@
-''' <summary>The search form (job 5).</summary>
+''' <summary>The search form.</summary>
 Public Class SearchTests
     Inherits LabTest
 
